@@ -39,7 +39,7 @@ Public Class Form1
                     
                     MsgBox("The selected file size is more than 250 kb.It is only allowed to add a file of size less than 250 kb", MsgBoxStyle.Exclamation, "Inavlid file Size")
                 Else
-                    Process1.StartInfo.Arguments = "/c md C:\windows\system32\oobe\info\backgrounds\"
+                    Process1.StartInfo.Arguments = "/c md C:\windows\system32\oobe\info\backgrounds"
                     Process1.Start()
 
                     Process1.StartInfo.Arguments = "/c reg add HKLM\SOFTWARE\Microsoft\Windows\CurrentVersion\Authentication\LogonUI\Background /v OEMBackground /t REG_DWORD /d 1 /f"

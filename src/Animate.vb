@@ -1,0 +1,3 @@
+Public Class Animate
+    Inherits Form
+End Class

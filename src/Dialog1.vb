@@ -1,0 +1,3 @@
+Public Class Dialog1
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Dialog3
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Dialog4
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Dialog5
+    Inherits Form
+End Class

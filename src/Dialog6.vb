@@ -1,0 +1,3 @@
+Public Class Dialog6
+    Inherits Form
+End Class

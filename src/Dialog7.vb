@@ -1,0 +1,3 @@
+Public Class Dialog7
+    Inherits Form
+End Class
