@@ -1,3 +1,8 @@
 Public Class Dialog8
-    Inherits Form
+    Inherits PictureDialog
+
+    Public Sub New()
+        MyBase.New("System32\", "authui", "Repl.bru", "suprt\file1a.bmp", "suprt\file4a.bmp")
+        Me.Text = "Ease of Access"
+    End Sub
 End Class
