@@ -1,3 +1,6 @@
 Public Class Dialog3
-    Inherits Form
+    ' The program's name and version are those of Form1's title.
+    Private Sub Dialog3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Label1.Text = Form1.Text
+    End Sub
 End Class
