@@ -45,17 +45,14 @@ Public Class Form1Tests
     Sub BackgroundOverTheSizeLimitOrNotPickedIsRefused()
         Run(Sub()
                 Dim form As Form1 = Forms.Form1
-                Dim caption As String = Nothing
+                Dim captions As New List(Of String)
                 Answer(Click("Cancel"))
                 form.Button1.PerformClick()
                 Assert.Equal("No image is selected", form.ErrorProvider1.GetError(form.Button1))
 
-                Answer(PickFile(Picture(Color.Red, True)), Sub(box)
-                                                               caption = box.Text
-                                                               box.Close()
-                                                           End Sub)
+                Answer(PickFile(Picture(Color.Red, True)), Note(captions))
                 form.Button1.PerformClick()
-                Assert.Equal("Inavlid file Size", caption)
+                Assert.Equal({"Inavlid file Size"}, captions)
                 Assert.False(File.Exists(Installed))
             End Sub)
     End Sub

@@ -1,5 +1,6 @@
 Imports System.Runtime.ExceptionServices
 Imports System.Threading
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 ''' <summary>
 ''' Runs each test as the program runs: in the run folder (the working folder), on a thread of its
 ''' own so that it gets new default forms, with the stand-in drive laid anew. The registry is kept,
@@ -39,7 +40,8 @@ Module UI
     ''' <summary>
     ''' Answers the modal windows that the next steps open, in order: each action gets the window (a
     ''' dialog, a message box or a file dialog) once it has waited for the user for a tick (Mono's
-    ''' file dialog deadlocks when it is closed while it still makes its thumbnails).
+    ''' file dialog deadlocks when it is closed while it still makes its thumbnails). The action runs
+    ''' after the tick, since Mono gives no tick while one runs and an action may open another window.
     ''' </summary>
     Sub Answer(ByVal ParamArray actions() As Action(Of Form))
         Dim queue As New Queue(Of Action(Of Form))(actions)
@@ -51,14 +53,27 @@ Module UI
                                    If top Is Nothing OrElse top Is last Then Return
                                    last = top
                                    If queue.Count = 1 Then timer.Stop()
-                                   queue.Dequeue()(top)
+                                   Dim act As Action(Of Form) = queue.Dequeue()
+                                   top.BeginInvoke(Sub() act(top))
                                End Sub
         timer.Start()
     End Sub
 
-    ' Clicks the window's button that has this text.
+    ' Clicks the first button in the window that has this text.
     Function Click(ByVal text As String) As Action(Of Form)
-        Return Sub(f) f.Controls.OfType(Of Button).First(Function(b) b.Text = text).PerformClick()
+        Return Sub(f) Buttons(f).First(Function(b) b.Text = text).PerformClick()
+    End Function
+
+    Private Function Buttons(ByVal parent As Control) As IEnumerable(Of Button)
+        Return parent.Controls.OfType(Of Button).Concat(parent.Controls.Cast(Of Control).SelectMany(AddressOf Buttons))
+    End Function
+
+    ' Notes the caption of a message box and closes it.
+    Function Note(ByVal captions As List(Of String)) As Action(Of Form)
+        Return Sub(box)
+                   captions.Add(box.Text)
+                   box.Close()
+               End Sub
     End Function
 
     ' Answers a file dialog with this file.
