@@ -10,12 +10,16 @@ Public Class Animate
         Return {ComboBox1, ComboBox2, ComboBox3}
     End Function
 
+    Private Shared Function Element(ByVal markup As XDocument, ByVal id As String) As XElement
+        Return markup...<element>.First(Function(el) el.@id = id)
+    End Function
+
     ' The default instance is kept between showings, so each showing reads the markup again.
     Private Sub Animate_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Not Visible Then Return
         Dim markup As XDocument = XDocument.Load("suprt\UIFILE.xml")
         For i As Integer = 0 To elements.Length - 1
-            Dim effect As String = markup...<element>.First(Function(el) el.@id = elements(i)).@animation
+            Dim effect As String = Element(markup, elements(i)).@animation
             Boxes(i).SelectedItem = If(effect, "None")
         Next
     End Sub
@@ -24,7 +28,7 @@ Public Class Animate
         Dim markup As XDocument = XDocument.Load("suprt\UIFILE.xml")
         For i As Integer = 0 To elements.Length - 1
             Dim effect As String = Boxes(i).SelectedItem
-            markup...<element>.First(Function(el) el.@id = elements(i)).SetAttributeValue("animation", If(effect = "None", Nothing, effect))
+            Element(markup, elements(i)).SetAttributeValue("animation", If(effect = "None", Nothing, effect))
         Next
         markup.Save("suprt\UIFILE.xml")
         PictureDialog.Apply("System32\", "authui", "Repl.bru")

@@ -12,7 +12,8 @@ Module UI
     End Function
 
     Sub Run(ByVal body As Action)
-        Shell("rm -rf C: suprt && ../stubs/setup .")
+        ' The program does not wait for some of its cmd lines, which may still run from the last test.
+        Shell("while pgrep -x cmd; do sleep 0.1; done; rm -rf C: suprt && ../stubs/setup .")
         Dim failure As ExceptionDispatchInfo = Nothing
         Dim t As New Thread(Sub()
                                 Try
@@ -46,7 +47,7 @@ Module UI
     Sub Answer(ByVal ParamArray actions() As Action(Of Form))
         Dim queue As New Queue(Of Action(Of Form))(actions)
         Dim seen As Form = Nothing, last As Form = Nothing
-        Dim timer As New System.Windows.Forms.Timer With {.Interval = 300}
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 500}
         AddHandler timer.Tick, Sub()
                                    Dim top As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
                                    If top IsNot seen Then seen = top : Return
@@ -97,7 +98,8 @@ Module UI
             Runtime.InteropServices.Marshal.Copy(bytes, 0, data.Scan0, bytes.Length)
             bmp.UnlockBits(data)
         End If
-        Picture = IO.Path.GetTempFileName() & ".png"
+        ' A folder of their own, since Mono's file dialog opens where it was last and makes thumbnails.
+        Picture = Directory.CreateDirectory("pictures").FullName & "/" & colour.ToArgb() & noise & ".png"
         bmp.Save(Picture, Imaging.ImageFormat.Png)
     End Function
 
