@@ -159,7 +159,7 @@ Public Class DialogTests
 
     <Fact>
     Sub RssListsTheTitlesOfTheFeed()
-        Dim feed As String = IO.Path.GetTempFileName()
+        Dim feed As String = "test.rss"
         File.WriteAllText(feed, "<rss><channel><item><title>One</title></item><item><title>Two</title></item></channel></rss>")
         WindowsApplication1.My.MySettings.Default("RssFeed") = feed
         Run(Sub()
