@@ -14,17 +14,22 @@ Public Class Form1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
        
         OpenFileDialog1.Filter = "Picture files (*.*)|*.*"
-        OpenFileDialog1.ShowDialog()
-        ' The designer sets FileName to "OpenFileDialog1", so it still holds that text if the
-        ' dialog was cancelled before any file was ever chosen.
-        If OpenFileDialog1.FileName = "OpenFileDialog1" Then
+        ' A cancelled dialog leaves FileName as it was (the designer sets "OpenFileDialog1"), so
+        ' the dialog's result tells whether a file was chosen this time.
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then
             ErrorProvider1.SetError(Button1, "No image is selected")
         Else
             ErrorProvider1.Clear()
             If OpenFileDialog1.FileName = "" Then
 
             Else
-                PictureBox1.Load(OpenFileDialog1.FileName)
+                ' The filter lets any file through, and one that is not an image can't be loaded.
+                Try
+                    PictureBox1.Load(OpenFileDialog1.FileName)
+                Catch ex As Exception
+                    ErrorProvider1.SetError(Button1, "The selected file is not an image")
+                    Exit Sub
+                End Try
                 ' The image is stretched to exactly 1024x768 whatever its shape, so a 1920x1080
                 ' picture loses its aspect ratio.
                 Dim bmp As New Bitmap(1024, 768)
@@ -164,7 +169,7 @@ Public Class Form1
 
         PictureBox5.Load("suprt\file1.bmp")
         PictureBox4.Load("Suprt\Back.bmp")
-        PictureBox7.BackgroundImage = New Bitmap("Suprt\UIF.bmp")
+        PictureBox7.BackgroundImage = Image.FromStream(New IO.MemoryStream(My.Computer.FileSystem.ReadAllBytes("Suprt\UIF.bmp")))
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -227,7 +232,7 @@ Public Class Form1
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Dialog6.ShowDialog()
-        PictureBox7.BackgroundImage = New Bitmap("Suprt\UIF.bmp")
+        PictureBox7.BackgroundImage = Image.FromStream(New IO.MemoryStream(My.Computer.FileSystem.ReadAllBytes("Suprt\UIF.bmp")))
 
     End Sub
 
@@ -343,6 +348,10 @@ Public Class Form1
         oureIs.DrawImage(base4s, 7, 2)
         oureIs.DrawImage(base4sl, 43, 10)
         PictureBox3.Image = oureA
+        base1s.Dispose()
+        base1sl.Dispose()
+        base4s.Dispose()
+        base4sl.Dispose()
         PictureBox5.Load("Suprt\file1.bmp")
 
         Dim oure As New Bitmap(35, 28)
@@ -356,8 +365,10 @@ Public Class Form1
         oureI.DrawImage(base1, 0, 0)
         oureI.DrawImage(base4, 6, 2)
         PictureBox6.Image = oure
+        base1.Dispose()
+        base4.Dispose()
 
-        PictureBox7.BackgroundImage = New Bitmap("Suprt\UIF.bmp")
+        PictureBox7.BackgroundImage = Image.FromStream(New IO.MemoryStream(My.Computer.FileSystem.ReadAllBytes("Suprt\UIF.bmp")))
         PictureBox4.Load("Suprt\Back.bmp")
 
     End Sub

@@ -48,10 +48,17 @@ Public Class PictureDialog
     ''' </summary>
     Private Sub Pick(ByVal index As Integer)
         If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Return
+        ErrorProvider1.Clear()
         Dim bmp As New Bitmap(boxes(index).Image.Width, boxes(index).Image.Height)
-        Using file As New Bitmap(OpenFileDialog1.FileName), gphx As Graphics = Graphics.FromImage(bmp)
-            gphx.DrawImage(file, 0, 0, bmp.Width, bmp.Height)
-        End Using
+        ' The filter lets any file through, and one that is not an image can't be loaded.
+        Try
+            Using file As New Bitmap(OpenFileDialog1.FileName), gphx As Graphics = Graphics.FromImage(bmp)
+                gphx.DrawImage(file, 0, 0, bmp.Width, bmp.Height)
+            End Using
+        Catch ex As Exception
+            ErrorProvider1.SetError(boxes(index), "The selected file is not an image")
+            Return
+        End Try
         picked(index) = bmp
         boxes(index).Image = bmp
     End Sub

@@ -36,14 +36,16 @@ Public Class DialogTests
     Sub PictureDialogWithNothingPickedStaysOpenAndChangesNothing()
         Run(Sub()
                 Dim shown As String = Nothing
-                Answer(Sub(f As Form)
-                           Dim dialog As Dialog1 = f
-                           dialog.OK_Button.PerformClick()
-                           shown = dialog.ErrorProvider1.GetError(dialog.OK_Button) & "|" & dialog.Visible
-                           dialog.Close()
-                       End Sub)
+                File.WriteAllText("notes.txt", "not an image")
+                Answer(Click("Browse"), PickFile(Path.GetFullPath("notes.txt")), Sub(f As Form)
+                                                                                     Dim dialog As Dialog1 = f
+                                                                                     shown = dialog.ErrorProvider1.GetError(dialog.FlowLayoutPanel1.Controls(0))
+                                                                                     dialog.OK_Button.PerformClick()
+                                                                                     shown &= "|" & dialog.ErrorProvider1.GetError(dialog.OK_Button) & "|" & dialog.Visible
+                                                                                     dialog.Close()
+                                                                                 End Sub)
                 Forms.Form1.Button11.PerformClick()
-                Assert.Equal("No picture is selected|True", shown)
+                Assert.Equal("The selected file is not an image|No picture is selected|True", shown)
                 Assert.False(File.Exists("C:/Windows/System32/authui_original.dll"))
             End Sub)
     End Sub

@@ -38,6 +38,12 @@ Public Class Form1Tests
                 form.Button2.PerformClick()
                 AssertOEMBackground(0)
                 Assert.Equal(New Bitmap("C:/Windows/System32/oobe/background.bmp").GetPixel(5, 5), CType(form.PictureBox1.Image, Bitmap).GetPixel(5, 5))
+
+                ' Cancelling puts back nothing, though a file was picked before.
+                File.Delete(Installed)
+                Answer(Click("Cancel"))
+                form.Button1.PerformClick()
+                Assert.False(File.Exists(Installed))
             End Sub)
     End Sub
 
@@ -49,6 +55,11 @@ Public Class Form1Tests
                 Answer(Click("Cancel"))
                 form.Button1.PerformClick()
                 Assert.Equal("No image is selected", form.ErrorProvider1.GetError(form.Button1))
+
+                File.WriteAllText("notes.txt", "not an image")
+                Answer(PickFile(Path.GetFullPath("notes.txt")))
+                form.Button1.PerformClick()
+                Assert.Equal("The selected file is not an image", form.ErrorProvider1.GetError(form.Button1))
 
                 Answer(PickFile(Picture(Color.Red, True)), Note(captions))
                 form.Button1.PerformClick()
