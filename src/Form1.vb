@@ -136,6 +136,7 @@ Public Class Form1
         oureI = Graphics.FromImage(oure)
         oureI.DrawImage(base1, 0, 0)
         oureI.DrawImage(base4, 6, 2)
+        oureI.Dispose()
 
         PictureBox6.Image = oure
         ' Bitmaps built from files keep those files locked until they are disposed, and the
@@ -161,6 +162,7 @@ Public Class Form1
         oureIs.DrawImage(base1sl, 38, 0)
         oureIs.DrawImage(base4s, 7, 2)
         oureIs.DrawImage(base4sl, 43, 10)
+        oureIs.Dispose()
         PictureBox3.Image = oureA
         base1s.Dispose()
         base1sl.Dispose()
@@ -178,6 +180,7 @@ Public Class Form1
         Process1.Start()
 
         PictureBox1.Load("C:\Windows\System32\oobe\background.bmp")
+        Button2.Enabled = False
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
@@ -211,6 +214,7 @@ Public Class Form1
         oureIs.DrawImage(base1sl, 38, 0)
         oureIs.DrawImage(base4s, 7, 2)
         oureIs.DrawImage(base4sl, 43, 10)
+        oureIs.Dispose()
         PictureBox3.Image = oureA
         base1s.Dispose()
         base1sl.Dispose()
@@ -252,6 +256,7 @@ Public Class Form1
         oureI = Graphics.FromImage(oure)
         oureI.DrawImage(base1, 0, 0)
         oureI.DrawImage(base4, 6, 2)
+        oureI.Dispose()
 
         PictureBox6.Image = oure
         base1.Dispose()
@@ -327,7 +332,13 @@ Public Class Form1
         Process1.Start()
         Process1.WaitForExit()
 
+        Process1.StartInfo.Arguments = "/c Copy %windir%\Branding\Basebrd\Basebrd.dll basebrd.dll"
+        Process1.Start()
+        Process1.WaitForExit()
         Process1.StartInfo.Arguments = "/c Lib_Bt.dll Scrip2.bru"
+        Process1.Start()
+        Process1.WaitForExit()
+        Process1.StartInfo.Arguments = "/c del basebrd.dll,authui.dll"
         Process1.Start()
         Process1.WaitForExit()
 
@@ -347,6 +358,7 @@ Public Class Form1
         oureIs.DrawImage(base1sl, 38, 0)
         oureIs.DrawImage(base4s, 7, 2)
         oureIs.DrawImage(base4sl, 43, 10)
+        oureIs.Dispose()
         PictureBox3.Image = oureA
         base1s.Dispose()
         base1sl.Dispose()
@@ -364,6 +376,7 @@ Public Class Form1
         oureI = Graphics.FromImage(oure)
         oureI.DrawImage(base1, 0, 0)
         oureI.DrawImage(base4, 6, 2)
+        oureI.Dispose()
         PictureBox6.Image = oure
         base1.Dispose()
         base4.Dispose()
@@ -390,7 +403,7 @@ Public Class Form1
         If Registry.GetValue("HKEY_USERS\.DEFAULT\Control Panel\Desktop", "ScreenSaveActive", 0) = 0 Then
             Form2.ShowDialog()
         Else
-            Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Desktop", "ScreenSaveActive", 0)
+            Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Desktop", "ScreenSaveActive", "0")
             Button9.Text = ("Enable Logon Screen Saver")
         End If
 

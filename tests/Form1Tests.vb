@@ -90,7 +90,7 @@ Public Class Form1Tests
                 Dim form As Form1 = Forms.Form1
                 Assert.Equal("Disable Logon Screen Saver", form.Button9.Text)
                 form.Button9.PerformClick()
-                Assert.Equal(0, Registry.GetValue("HKEY_USERS\.DEFAULT\Control Panel\Desktop", "ScreenSaveActive", 1))
+                Assert.Equal("0", Registry.GetValue("HKEY_USERS\.DEFAULT\Control Panel\Desktop", "ScreenSaveActive", 1))
                 Assert.Equal("Enable Logon Screen Saver", form.Button9.Text)
             End Sub)
     End Sub
