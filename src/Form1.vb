@@ -6,7 +6,7 @@ Imports Microsoft.Win32
 ''' has run.
 ''' </summary>
 Public Class Form1
-    Dim q As Char
+    Dim quote As Char
 
     ''' <summary>
     ''' Picks an image, scales it to a 1024x768 JPEG and installs it as the custom logon background.
@@ -76,7 +76,7 @@ Public Class Form1
     ''' the system DLLs, then builds the previews.
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        q = Label3.Text
+        quote = Label3.Text
         ' A missing value counts as 0. The caption names the action the next click will take.
         If Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Authentication\LogonUI\BootAnimation", "DisableStartupSound", 0) = 0 Then
             Button8.Text = "Disable Startup Sound"
@@ -87,7 +87,7 @@ Public Class Form1
         If Registry.GetValue("HKEY_USERS\.DEFAULT\Control Panel\Desktop", "ScreenSaveActive", 0) = 0 Then
             Button9.Text = "Enable Logon Screen Saver"
         Else
-            Button9.Text = ("Disable Logon Screen Saver")
+            Button9.Text = "Disable Logon Screen Saver"
         End If
         ' Restore works from this backup, so the button is enabled only when the backup exists.
         If My.Computer.FileSystem.FileExists("C:\Windows\System32\authui_original.dll") Then
@@ -126,19 +126,19 @@ Public Class Form1
 
         ' All bitmaps get the same 100 dpi. DrawImage at a point scales by DPI, so matching values
         ' keep the pixels 1:1 and the offsets exact.
-        Dim oure As New Bitmap(35, 28)
+        Dim easeOfAccessPreview As New Bitmap(35, 28)
         Dim base1 As Bitmap = New Bitmap("suprt\file1a.bmp")
         Dim base4 As Bitmap = New Bitmap("suprt\file4a.bmp")
-        Dim oureI As Graphics
-        oure.SetResolution(100, 100)
+        Dim easeOfAccessGraphics As Graphics
+        easeOfAccessPreview.SetResolution(100, 100)
         base1.SetResolution(100, 100)
         base4.SetResolution(100, 100)
-        oureI = Graphics.FromImage(oure)
-        oureI.DrawImage(base1, 0, 0)
-        oureI.DrawImage(base4, 6, 2)
-        oureI.Dispose()
+        easeOfAccessGraphics = Graphics.FromImage(easeOfAccessPreview)
+        easeOfAccessGraphics.DrawImage(base1, 0, 0)
+        easeOfAccessGraphics.DrawImage(base4, 6, 2)
+        easeOfAccessGraphics.Dispose()
 
-        PictureBox6.Image = oure
+        PictureBox6.Image = easeOfAccessPreview
         ' Bitmaps built from files keep those files locked until they are disposed, and the
         ' dialogs work on these files.
         base1.Dispose()
@@ -146,24 +146,24 @@ Public Class Form1
 
         ' The preview is 58x28. One pair of images starts at x 0 and the other at x 38, each with
         ' an overlay drawn on top.
-        Dim oureA As New Bitmap(58, 28)
+        Dim shutdownPreview As New Bitmap(58, 28)
         Dim base1s As Bitmap = New Bitmap("suprt\file1s.bmp")
         Dim base1sl As Bitmap = New Bitmap("suprt\file1sl.bmp")
         Dim base4s As Bitmap = New Bitmap("suprt\file4s.bmp")
         Dim base4sl As Bitmap = New Bitmap("suprt\file4sl.bmp")
-        Dim oureIs As Graphics
-        oureA.SetResolution(100, 100)
+        Dim shutdownGraphics As Graphics
+        shutdownPreview.SetResolution(100, 100)
         base1s.SetResolution(100, 100)
         base1sl.SetResolution(100, 100)
         base4s.SetResolution(100, 100)
         base4sl.SetResolution(100, 100)
-        oureIs = Graphics.FromImage(oureA)
-        oureIs.DrawImage(base1s, 0, 0)
-        oureIs.DrawImage(base1sl, 38, 0)
-        oureIs.DrawImage(base4s, 7, 2)
-        oureIs.DrawImage(base4sl, 43, 10)
-        oureIs.Dispose()
-        PictureBox3.Image = oureA
+        shutdownGraphics = Graphics.FromImage(shutdownPreview)
+        shutdownGraphics.DrawImage(base1s, 0, 0)
+        shutdownGraphics.DrawImage(base1sl, 38, 0)
+        shutdownGraphics.DrawImage(base4s, 7, 2)
+        shutdownGraphics.DrawImage(base4sl, 43, 10)
+        shutdownGraphics.Dispose()
+        PictureBox3.Image = shutdownPreview
         base1s.Dispose()
         base1sl.Dispose()
         base4s.Dispose()
@@ -198,24 +198,24 @@ Public Class Form1
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         Dialog2.ShowDialog()
         ' This is the same composite Form1_Load builds, redrawn from the current files.
-        Dim oureA As New Bitmap(58, 28)
+        Dim shutdownPreview As New Bitmap(58, 28)
         Dim base1s As Bitmap = New Bitmap("suprt\file1s.bmp")
         Dim base1sl As Bitmap = New Bitmap("suprt\file1sl.bmp")
         Dim base4s As Bitmap = New Bitmap("suprt\file4s.bmp")
         Dim base4sl As Bitmap = New Bitmap("suprt\file4sl.bmp")
-        Dim oureIs As Graphics
-        oureA.SetResolution(100, 100)
+        Dim shutdownGraphics As Graphics
+        shutdownPreview.SetResolution(100, 100)
         base1s.SetResolution(100, 100)
         base1sl.SetResolution(100, 100)
         base4s.SetResolution(100, 100)
         base4sl.SetResolution(100, 100)
-        oureIs = Graphics.FromImage(oureA)
-        oureIs.DrawImage(base1s, 0, 0)
-        oureIs.DrawImage(base1sl, 38, 0)
-        oureIs.DrawImage(base4s, 7, 2)
-        oureIs.DrawImage(base4sl, 43, 10)
-        oureIs.Dispose()
-        PictureBox3.Image = oureA
+        shutdownGraphics = Graphics.FromImage(shutdownPreview)
+        shutdownGraphics.DrawImage(base1s, 0, 0)
+        shutdownGraphics.DrawImage(base1sl, 38, 0)
+        shutdownGraphics.DrawImage(base4s, 7, 2)
+        shutdownGraphics.DrawImage(base4sl, 43, 10)
+        shutdownGraphics.Dispose()
+        PictureBox3.Image = shutdownPreview
         base1s.Dispose()
         base1sl.Dispose()
         base4s.Dispose()
@@ -246,19 +246,19 @@ Public Class Form1
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dialog8.ShowDialog()
-        Dim oure As New Bitmap(35, 28)
+        Dim easeOfAccessPreview As New Bitmap(35, 28)
         Dim base1 As Bitmap = New Bitmap("suprt\file1a.bmp")
         Dim base4 As Bitmap = New Bitmap("suprt\file4a.bmp")
-        Dim oureI As Graphics
-        oure.SetResolution(100, 100)
+        Dim easeOfAccessGraphics As Graphics
+        easeOfAccessPreview.SetResolution(100, 100)
         base1.SetResolution(100, 100)
         base4.SetResolution(100, 100)
-        oureI = Graphics.FromImage(oure)
-        oureI.DrawImage(base1, 0, 0)
-        oureI.DrawImage(base4, 6, 2)
-        oureI.Dispose()
+        easeOfAccessGraphics = Graphics.FromImage(easeOfAccessPreview)
+        easeOfAccessGraphics.DrawImage(base1, 0, 0)
+        easeOfAccessGraphics.DrawImage(base4, 6, 2)
+        easeOfAccessGraphics.Dispose()
 
-        PictureBox6.Image = oure
+        PictureBox6.Image = easeOfAccessPreview
         base1.Dispose()
         base4.Dispose()
     End Sub
@@ -342,42 +342,42 @@ Public Class Form1
         Process1.Start()
         Process1.WaitForExit()
 
-        Dim oureA As New Bitmap(58, 28)
+        Dim shutdownPreview As New Bitmap(58, 28)
         Dim base1s As Bitmap = New Bitmap("suprt\file1s.bmp")
         Dim base1sl As Bitmap = New Bitmap("suprt\file1sl.bmp")
         Dim base4s As Bitmap = New Bitmap("suprt\file4s.bmp")
         Dim base4sl As Bitmap = New Bitmap("suprt\file4sl.bmp")
-        Dim oureIs As Graphics
-        oureA.SetResolution(100, 100)
+        Dim shutdownGraphics As Graphics
+        shutdownPreview.SetResolution(100, 100)
         base1s.SetResolution(100, 100)
         base1sl.SetResolution(100, 100)
         base4s.SetResolution(100, 100)
         base4sl.SetResolution(100, 100)
-        oureIs = Graphics.FromImage(oureA)
-        oureIs.DrawImage(base1s, 0, 0)
-        oureIs.DrawImage(base1sl, 38, 0)
-        oureIs.DrawImage(base4s, 7, 2)
-        oureIs.DrawImage(base4sl, 43, 10)
-        oureIs.Dispose()
-        PictureBox3.Image = oureA
+        shutdownGraphics = Graphics.FromImage(shutdownPreview)
+        shutdownGraphics.DrawImage(base1s, 0, 0)
+        shutdownGraphics.DrawImage(base1sl, 38, 0)
+        shutdownGraphics.DrawImage(base4s, 7, 2)
+        shutdownGraphics.DrawImage(base4sl, 43, 10)
+        shutdownGraphics.Dispose()
+        PictureBox3.Image = shutdownPreview
         base1s.Dispose()
         base1sl.Dispose()
         base4s.Dispose()
         base4sl.Dispose()
         PictureBox5.Load("Suprt\file1.bmp")
 
-        Dim oure As New Bitmap(35, 28)
+        Dim easeOfAccessPreview As New Bitmap(35, 28)
         Dim base1 As Bitmap = New Bitmap("suprt\file1a.bmp")
         Dim base4 As Bitmap = New Bitmap("suprt\file4a.bmp")
-        Dim oureI As Graphics
-        oure.SetResolution(100, 100)
+        Dim easeOfAccessGraphics As Graphics
+        easeOfAccessPreview.SetResolution(100, 100)
         base1.SetResolution(100, 100)
         base4.SetResolution(100, 100)
-        oureI = Graphics.FromImage(oure)
-        oureI.DrawImage(base1, 0, 0)
-        oureI.DrawImage(base4, 6, 2)
-        oureI.Dispose()
-        PictureBox6.Image = oure
+        easeOfAccessGraphics = Graphics.FromImage(easeOfAccessPreview)
+        easeOfAccessGraphics.DrawImage(base1, 0, 0)
+        easeOfAccessGraphics.DrawImage(base4, 6, 2)
+        easeOfAccessGraphics.Dispose()
+        PictureBox6.Image = easeOfAccessPreview
         base1.Dispose()
         base4.Dispose()
 
@@ -404,7 +404,7 @@ Public Class Form1
             Form2.ShowDialog()
         Else
             Registry.SetValue("HKEY_USERS\.DEFAULT\Control Panel\Desktop", "ScreenSaveActive", "0")
-            Button9.Text = ("Enable Logon Screen Saver")
+            Button9.Text = "Enable Logon Screen Saver"
         End If
 
     End Sub
