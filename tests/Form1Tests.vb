@@ -1,6 +1,6 @@
 Imports Microsoft.Win32
 Imports System.Threading
-''' <summary>Form1's own jobs, clicked as a user does.</summary>
+''' <summary>What Form1 does itself, clicked as a user does.</summary>
 Public Class Form1Tests
     Private Const Background As String = "registry/LocalMachine/software/microsoft/windows/currentversion/authentication/logonui/background/values.xml"
     Private Const Installed As String = "C:/Windows/System32/oobe/info/backgrounds/backgrounddefault.jpg"
